@@ -1,0 +1,56 @@
+Imports ASCOM
+Imports ASCOM.Utilities
+
+<System.Runtime.InteropServices.ComVisible(False)> _
+Public Class SetupDialogForm
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Load, AddressOf SetupDialogForm_Load
+        AddHandler btnOK.Click, AddressOf btnOK_Click
+    End Sub
+
+    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox1.Click
+        Try : System.Diagnostics.Process.Start("http://ascom-standards.org/") : Catch noBrowser As System.ComponentModel.Win32Exception
+            ' Only this error code shows a message; any other Win32Exception is ignored silently.
+            If (noBrowser.ErrorCode = -2147467259) Then MessageBox.Show(noBrowser.Message)
+        Catch other As System.Exception : MessageBox.Show(other.Message) : End Try
+    End Sub
+
+    Private Sub CclButton_Click(sender As System.Object, e As System.EventArgs) Handles CclButton.Click
+        ' Closes without reading any of the fields.
+        Me.Close()
+    End Sub
+
+    Private Sub Labelwt_Click(sender As System.Object, e As System.EventArgs) Handles Labelwt.Click
+        Try : System.Diagnostics.Process.Start("http://www.cynotix.co.uk/") : Catch noBrowser As System.ComponentModel.Win32Exception
+            If (noBrowser.ErrorCode = -2147467259) Then MessageBox.Show(noBrowser.Message)
+        Catch other As System.Exception : MessageBox.Show(other.Message) : End Try
+    End Sub
+
+    Private Sub chkAdvanced_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkAdvanced.CheckedChanged
+        ' CheckedChanged also fires when Checked is set from code, so setting it to True there
+        ' shows the warning too.
+        If chkAdvanced.Checked Then
+            txtMaxPos.Enabled = True
+            txtMinPos.Enabled = True
+            txtRDF.Enabled = True
+            MessageBox.Show("These functions are for ADVANCED USERS only.  Change the default settings in these fields only when requested by Cynotix support.  Incorrect settings may cause your focuser not to work")
+        Else
+            txtMaxPos.Enabled = False
+            txtMinPos.Enabled = False
+            txtRDF.Enabled = False
+        End If
+    End Sub
+
+    Private Function checkint(strval As String) As Integer
+        ' Non-numeric or negative text returns -1, so -1 marks invalid input. Fractions are
+        ' truncated, e.g. "12.7" gives 12.
+        If IsNumeric(strval) AndAlso Val(Int(strval)) >= 0 Then
+            Return CInt(Int(Val(strval)))
+        Else
+            Return -1
+        End If
+    End Function
+
+End Class

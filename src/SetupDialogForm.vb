@@ -10,6 +10,48 @@ Public Class SetupDialogForm
         AddHandler btnOK.Click, AddressOf btnOK_Click
     End Sub
 
+    Private Sub SetupDialogForm_Load(sender As System.Object, e As System.EventArgs)
+        optLast.Checked = Not Focuser.startSpecific
+        optSpecific.Checked = Focuser.startSpecific
+        txtSpecific.Text = CStr(Focuser.specificPosition)
+        chkBacklash.Checked = Focuser.backlashEnabled
+        txtBackAmount.Text = CStr(Focuser.backlashAmount)
+        trkDelay.Value = Focuser.focuserSpeed
+        chkRev.Checked = Focuser.reverseDirection
+        txtStepSize.Text = CStr(Focuser.stepSize)
+        txtMinPos.Text = CStr(Focuser.minPosition)
+        txtMaxPos.Text = CStr(Focuser.maxPosition)
+        txtRDF.Text = CStr(Focuser.rdf)
+        ' The advanced fields open locked.
+        chkAdvanced.Checked = False
+        chkAdvanced_CheckedChanged(chkAdvanced, e)
+    End Sub
+
+    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs)
+        ' Every numeric field must pass checkint before any setting is stored.
+        Dim fields As TextBox() = {txtSpecific, txtBackAmount, txtStepSize, txtMinPos, txtMaxPos, txtRDF}
+        Dim names As String() = {"Specific Position", "Backlash Amount", "Step Size", "Min Pos", "Max Pos", "RDF"}
+        Dim values(5) As Integer
+        For i As Integer = 0 To 5
+            values(i) = checkint(fields(i).Text)
+            If values(i) = -1 Then
+                MessageBox.Show(names(i) & " must be a whole number of 0 or more.")
+                Exit Sub
+            End If
+        Next
+        Focuser.startSpecific = optSpecific.Checked
+        Focuser.specificPosition = values(0)
+        Focuser.backlashEnabled = chkBacklash.Checked
+        Focuser.backlashAmount = values(1)
+        Focuser.focuserSpeed = trkDelay.Value
+        Focuser.reverseDirection = chkRev.Checked
+        Focuser.stepSize = values(2)
+        Focuser.minPosition = values(3)
+        Focuser.maxPosition = values(4)
+        Focuser.rdf = values(5)
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
     Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox1.Click
         Try : System.Diagnostics.Process.Start("http://ascom-standards.org/") : Catch noBrowser As System.ComponentModel.Win32Exception
             ' Only this error code shows a message; any other Win32Exception is ignored silently.

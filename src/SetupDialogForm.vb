@@ -22,8 +22,7 @@ Public Class SetupDialogForm
         txtMinPos.Text = CStr(Focuser.minPosition)
         txtMaxPos.Text = CStr(Focuser.maxPosition)
         txtRDF.Text = CStr(Focuser.rdf)
-        ' The advanced fields open locked.
-        chkAdvanced.Checked = False
+        ' Enable opens unchecked, so the advanced fields open locked.
         chkAdvanced_CheckedChanged(chkAdvanced, e)
     End Sub
 

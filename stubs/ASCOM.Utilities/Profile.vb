@@ -15,8 +15,9 @@ Public Class Profile
     Public Sub WriteValue(DriverID As String, Name As String, Value As String)
         Dim values = ReadValues(DriverID)
         values(Name) = Value
-        Directory.CreateDirectory(Path.GetDirectoryName(FileOf(DriverID)))
-        File.WriteAllLines(FileOf(DriverID), values.Select(Function(v) v.Key & "=" & v.Value))
+        Dim profileFile = FileOf(DriverID)
+        Directory.CreateDirectory(Path.GetDirectoryName(profileFile))
+        File.WriteAllLines(profileFile, values.Select(Function(v) v.Key & "=" & v.Value))
     End Sub
 
     Private Function FileOf(DriverID As String) As String
@@ -24,9 +25,9 @@ Public Class Profile
     End Function
 
     Private Function ReadValues(DriverID As String) As Dictionary(Of String, String)
-        Dim values As New Dictionary(Of String, String)
-        If File.Exists(FileOf(DriverID)) Then
-            For Each line In File.ReadAllLines(FileOf(DriverID))
+        Dim values As New Dictionary(Of String, String), profileFile = FileOf(DriverID)
+        If File.Exists(profileFile) Then
+            For Each line In File.ReadAllLines(profileFile)
                 Dim equals = line.IndexOf("="c)
                 values(line.Substring(0, equals)) = line.Substring(equals + 1)
             Next

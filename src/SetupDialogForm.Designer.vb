@@ -32,11 +32,11 @@ Partial Class SetupDialogForm
         Me.txtBackAmount = New System.Windows.Forms.TextBox()
         Me.chkBacklash = New System.Windows.Forms.CheckBox()
         Me.btnOK = New System.Windows.Forms.Button()
-        Me.CclButton = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
         Me.grpCopyright = New System.Windows.Forms.GroupBox()
         Me.lblVersion = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.Labelwt = New System.Windows.Forms.Label()
+        Me.lblWebsite = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.grpStepper = New System.Windows.Forms.GroupBox()
@@ -155,20 +155,20 @@ Partial Class SetupDialogForm
         Me.btnOK.Text = "&OK"
         Me.btnOK.UseVisualStyleBackColor = True
         '
-        'CclButton
+        'btnCancel
         '
-        Me.CclButton.Location = New System.Drawing.Point(474, 48)
-        Me.CclButton.Name = "CclButton"
-        Me.CclButton.Size = New System.Drawing.Size(89, 26)
-        Me.CclButton.TabIndex = 4
-        Me.CclButton.Text = "&Cancel"
-        Me.CclButton.UseVisualStyleBackColor = True
+        Me.btnCancel.Location = New System.Drawing.Point(474, 48)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(89, 26)
+        Me.btnCancel.TabIndex = 4
+        Me.btnCancel.Text = "&Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
         '
         'grpCopyright
         '
         Me.grpCopyright.Controls.Add(Me.lblVersion)
         Me.grpCopyright.Controls.Add(Me.Label7)
-        Me.grpCopyright.Controls.Add(Me.Labelwt)
+        Me.grpCopyright.Controls.Add(Me.lblWebsite)
         Me.grpCopyright.Controls.Add(Me.Label2)
         Me.grpCopyright.Location = New System.Drawing.Point(429, 196)
         Me.grpCopyright.Name = "grpCopyright"
@@ -194,16 +194,16 @@ Partial Class SetupDialogForm
         Me.Label7.TabIndex = 2
         Me.Label7.Text = "Driver Version"
         '
-        'Labelwt
+        'lblWebsite
         '
-        Me.Labelwt.AutoSize = True
-        Me.Labelwt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labelwt.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.Labelwt.Location = New System.Drawing.Point(18, 30)
-        Me.Labelwt.Name = "Labelwt"
-        Me.Labelwt.Size = New System.Drawing.Size(141, 13)
-        Me.Labelwt.TabIndex = 1
-        Me.Labelwt.Text = "http://www.cynotix.co.uk"
+        Me.lblWebsite.AutoSize = True
+        Me.lblWebsite.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblWebsite.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.lblWebsite.Location = New System.Drawing.Point(18, 30)
+        Me.lblWebsite.Name = "lblWebsite"
+        Me.lblWebsite.Size = New System.Drawing.Size(141, 13)
+        Me.lblWebsite.TabIndex = 1
+        Me.lblWebsite.Text = "http://www.cynotix.co.uk"
         '
         'Label2
         '
@@ -403,7 +403,7 @@ Partial Class SetupDialogForm
         Me.Controls.Add(Me.grpStepper)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.grpCopyright)
-        Me.Controls.Add(Me.CclButton)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.grpBacklash)
         Me.Controls.Add(Me.grpStartup)
@@ -436,9 +436,9 @@ Partial Class SetupDialogForm
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txtBackAmount As System.Windows.Forms.TextBox
     Friend WithEvents btnOK As System.Windows.Forms.Button
-    Friend WithEvents CclButton As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents grpCopyright As System.Windows.Forms.GroupBox
-    Friend WithEvents Labelwt As System.Windows.Forms.Label
+    Friend WithEvents lblWebsite As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents grpStepper As System.Windows.Forms.GroupBox

@@ -58,12 +58,12 @@ Public Class SetupDialogForm
         Catch other As System.Exception : MessageBox.Show(other.Message) : End Try
     End Sub
 
-    Private Sub CclButton_Click(sender As System.Object, e As System.EventArgs) Handles CclButton.Click
+    Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel.Click
         ' Closes without reading any of the fields.
         Me.Close()
     End Sub
 
-    Private Sub Labelwt_Click(sender As System.Object, e As System.EventArgs) Handles Labelwt.Click
+    Private Sub lblWebsite_Click(sender As System.Object, e As System.EventArgs) Handles lblWebsite.Click
         Try : System.Diagnostics.Process.Start("http://www.cynotix.co.uk/") : Catch noBrowser As System.ComponentModel.Win32Exception
             If (noBrowser.ErrorCode = -2147467259) Then MessageBox.Show(noBrowser.Message)
         Catch other As System.Exception : MessageBox.Show(other.Message) : End Try

@@ -133,7 +133,7 @@ Public Class SetupDialogTests
         Dim closed = RunDialog(Sub(dialog)
                                    Find(dialog, "txtStepSize").Text = "77"
                                    Find(dialog, "chkRev").Checked = True
-                                   Find(dialog, "CclButton").PerformClick()
+                                   Find(dialog, "btnCancel").PerformClick()
                                End Sub)
         Assert.True(closed)
         Assert.False(File.Exists(profileFile))
@@ -156,7 +156,7 @@ Public Class SetupDialogTests
     ' No browser starts here, so each link shows the form's own message of the failed start.
     <Theory>
     <InlineData("PictureBox1")>
-    <InlineData("Labelwt")>
+    <InlineData("lblWebsite")>
     Public Sub A_link_without_a_browser_shows_why(link As String)
         RunDialog(Sub(dialog) GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(dialog, link), {EventArgs.Empty}))
         Assert.Equal(New ComponentModel.Win32Exception(2).Message, Assert.Single(messages))

@@ -87,7 +87,7 @@ Public Class SetupDialogForm
     Private Function checkint(strval As String) As Integer
         ' Non-numeric, negative or too large text returns -1, so -1 marks invalid input. Fractions are
         ' truncated, e.g. "12.7" gives 12.
-        If IsNumeric(strval) AndAlso Val(Int(strval)) >= 0 AndAlso Int(Val(strval)) <= Integer.MaxValue Then
+        If IsNumeric(strval) AndAlso Int(strval) >= 0 AndAlso Int(Val(strval)) <= Integer.MaxValue Then
             Return CInt(Int(Val(strval)))
         Else
             Return -1
